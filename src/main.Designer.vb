@@ -119,6 +119,7 @@ Partial Class main
         Me.PictureBox.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PictureBox.TabIndex = 1
         Me.PictureBox.TabStop = False
+        Me.PictureBox.WaitOnLoad = True
         '
         'GroupBox2
         '

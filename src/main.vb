@@ -37,6 +37,9 @@ Public Class main
         Else
             saveSettings.cancelStartUp()
         End If
+        ' The tray icon goes before the program ends. Mono otherwise takes down a visible one
+        ' while it exits, and that fails or hangs.
+        systemTray.Visible = False
     End Sub
 
     ''' <summary>
@@ -290,7 +293,8 @@ Public Class main
     End Sub
 
     ''' <summary>
-    ''' This returns the text after the last backslash. It returns "" when there is no backslash,
+    ''' This returns the text after the last path separator, a backslash on Windows. It returns ""
+    ''' when there is none,
     ''' because Substring(-1) throws. Names over 15 characters become "..." plus their first 8, so
     ''' "holiday_beach_sunset.jpg" becomes "...holiday_".
     ''' </summary>
@@ -298,7 +302,7 @@ Public Class main
         Try
             Dim shortName As String = ""
             Dim i As Integer = fullName.Length - 1
-            While fullName.Substring(i, 1) <> "\"
+            While fullName.Substring(i, 1) <> System.IO.Path.DirectorySeparatorChar
                 shortName = fullName.Substring(i, 1) + shortName
                 i = i - 1
             End While

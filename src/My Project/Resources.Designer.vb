@@ -1,0 +1,24 @@
+Namespace My.Resources
+
+    'This module gives the resources of My Project/Resources.resx by name.
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute()> _
+    Friend Module Resources
+
+        Private resourceMan As Global.System.Resources.ResourceManager
+
+        Friend ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+            Get
+                If Object.ReferenceEquals(resourceMan, Nothing) Then
+                    resourceMan = New Global.System.Resources.ResourceManager("WindowsApplication1.Resources", GetType(Resources).Assembly)
+                End If
+                Return resourceMan
+            End Get
+        End Property
+
+        Friend ReadOnly Property folder() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("folder"), System.Drawing.Bitmap)
+            End Get
+        End Property
+    End Module
+End Namespace
