@@ -9,9 +9,11 @@ Public Class Desktop
 
     ''' <summary>
     ''' This writes the image as a BMP at path and makes that file the desktop wallpaper. The file
-    ''' is written through a stream, so the path goes through System.IO as it is given.
+    ''' is written through a stream, so the path goes through System.IO as it is given. With no
+    ''' image, the wallpaper stays as it is.
     ''' </summary>
     Public Sub changeWallpaper(ByVal image As Image, ByVal path As String)
+        If image Is Nothing Then Return
         Using file As New System.IO.FileStream(path, System.IO.FileMode.Create)
             image.Save(file, ImageFormat.Bmp)
         End Using

@@ -100,6 +100,9 @@ Public Class MainTests
     <Fact>
     Sub ApplyNowMakesEachImageInTurnTheWallpaper()
         Dim form As main = Fresh()
+        IO.File.Delete(Wallpaper)
+        Handle("LinkLabel1_LinkClicked", Nothing, Nothing)
+        Assert.False(IO.File.Exists(Wallpaper))
         form.bmpCheck.Checked = True
         Handle("listImages", Images("a.bmp", "b.bmp"))
         For Each i In {0, 1}
@@ -140,6 +143,8 @@ Public Class MainTests
         Assert.Equal(1, changes(1))
         Assert.Equal(0, form.dirList.SelectedIndex)
         Assert.Equal(2, changes(30))
+        Handle("clearBut_Click", Nothing, EventArgs.Empty)
+        Assert.Equal(0, changes(15))
     End Sub
 
     <Fact>
