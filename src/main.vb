@@ -55,7 +55,7 @@ Public Class main
     Private Sub Timer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer.Tick
         seconds = seconds + 1
         ' The combo text is in minutes. For example, "0.25" gives 15 ticks and "05" gives 300.
-        Dim interval As Integer = Convert.ToDecimal(intervalComboBox.Text) * 60
+        Dim interval As Integer = Convert.ToDecimal(intervalComboBox.Text, Globalization.CultureInfo.InvariantCulture) * 60
         If seconds >= interval Then
             seconds = 0
             If changeCKB.Checked Then
@@ -273,13 +273,13 @@ Public Class main
         If changeCKB.Checked Then
             ' This sets the counter one tick short of the interval, so the next tick changes the
             ' wallpaper at once. For example, "05" gives 299, and the next tick reaches 300.
-            seconds = Convert.ToDecimal(intervalComboBox.Text) * 60 - 1
+            seconds = Convert.ToDecimal(intervalComboBox.Text, Globalization.CultureInfo.InvariantCulture) * 60 - 1
         End If
     End Sub
 
     Private Sub loopCKB_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles loopCKB.CheckedChanged
         If changeCKB.Checked Then
-            seconds = Convert.ToDecimal(intervalComboBox.Text) * 60 - 1
+            seconds = Convert.ToDecimal(intervalComboBox.Text, Globalization.CultureInfo.InvariantCulture) * 60 - 1
         End If
     End Sub
 

@@ -117,6 +117,17 @@ Public Class MainTests
 
     <Fact>
     Sub TimedChangeComesEveryIntervalAndLoopsOnlyWithLoop()
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        ' A decimal comma must not change how "0.25" reads.
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            TimedChange()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+    End Sub
+
+    Private Sub TimedChange()
         Dim form As main = Fresh()
         form.pngCheck.Checked = True
         Handle("listImages", Images("a.png", "b.png"))
