@@ -220,7 +220,7 @@ Public Class main
         End If
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles addFolderBut.Click
+    Private Sub addFolderBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles addFolderBut.Click
         Dim browser As New FolderBrowserDialog
         If browser.ShowDialog() = Windows.Forms.DialogResult.OK Then
             listImages(browser.SelectedPath)
