@@ -53,7 +53,7 @@ Partial Class main
         Me.Timer = New System.Windows.Forms.Timer(Me.components)
         Me.systemTray = New System.Windows.Forms.NotifyIcon(Me.components)
         Me.hideButton = New System.Windows.Forms.Button()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.quitButton = New System.Windows.Forms.Button()
         Me.btIphoneApp = New System.Windows.Forms.Button()
         Me.GroupBox1.SuspendLayout()
         CType(Me.PictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -375,16 +375,16 @@ Partial Class main
         Me.hideButton.Text = ">>"
         Me.hideButton.UseVisualStyleBackColor = True
         '
-        'Button1
+        'quitButton
         '
-        Me.Button1.FlatAppearance.BorderColor = System.Drawing.Color.DarkGray
-        Me.Button1.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Button1.Location = New System.Drawing.Point(361, 420)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(64, 26)
-        Me.Button1.TabIndex = 16
-        Me.Button1.Text = "Quit"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.quitButton.FlatAppearance.BorderColor = System.Drawing.Color.DarkGray
+        Me.quitButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.quitButton.Location = New System.Drawing.Point(361, 420)
+        Me.quitButton.Name = "quitButton"
+        Me.quitButton.Size = New System.Drawing.Size(64, 26)
+        Me.quitButton.TabIndex = 16
+        Me.quitButton.Text = "Quit"
+        Me.quitButton.UseVisualStyleBackColor = True
         '
         'btIphoneApp
         '
@@ -404,7 +404,7 @@ Partial Class main
         Me.BackColor = System.Drawing.SystemColors.Control
         Me.ClientSize = New System.Drawing.Size(501, 458)
         Me.Controls.Add(Me.btIphoneApp)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.quitButton)
         Me.Controls.Add(Me.aboutButton)
         Me.Controls.Add(Me.moreButton)
         Me.Controls.Add(Me.hideButton)
@@ -454,7 +454,7 @@ Partial Class main
     Friend WithEvents systemTray As System.Windows.Forms.NotifyIcon
     Friend WithEvents addFolderBut As System.Windows.Forms.Button
     Friend WithEvents hideButton As System.Windows.Forms.Button
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents quitButton As System.Windows.Forms.Button
     Friend WithEvents picName As System.Windows.Forms.Label
     Friend WithEvents LinkLabel2 As System.Windows.Forms.LinkLabel
     Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel

@@ -255,7 +255,7 @@ Public Class main
         About.Show()
     End Sub
 
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub quitButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles quitButton.Click
         Dim result As DialogResult = MessageBox.Show("Are you sure you want to exit?", "Quit", MessageBoxButtons.YesNo, MessageBoxIcon.Information)
         If result = Windows.Forms.DialogResult.Yes Then
             ' End terminates without raising FormClosing, so settings are saved explicitly here
