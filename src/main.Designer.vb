@@ -26,8 +26,8 @@ Partial Class main
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(main))
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
         Me.picName = New System.Windows.Forms.Label()
-        Me.LinkLabel2 = New System.Windows.Forms.LinkLabel()
-        Me.LinkLabel1 = New System.Windows.Forms.LinkLabel()
+        Me.nextLink = New System.Windows.Forms.LinkLabel()
+        Me.applyNowLink = New System.Windows.Forms.LinkLabel()
         Me.PictureBox = New System.Windows.Forms.PictureBox()
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
         Me.addFolderBut = New System.Windows.Forms.Button()
@@ -65,8 +65,8 @@ Partial Class main
         'GroupBox1
         '
         Me.GroupBox1.Controls.Add(Me.picName)
-        Me.GroupBox1.Controls.Add(Me.LinkLabel2)
-        Me.GroupBox1.Controls.Add(Me.LinkLabel1)
+        Me.GroupBox1.Controls.Add(Me.nextLink)
+        Me.GroupBox1.Controls.Add(Me.applyNowLink)
         Me.GroupBox1.Controls.Add(Me.PictureBox)
         Me.GroupBox1.Location = New System.Drawing.Point(12, 13)
         Me.GroupBox1.Name = "GroupBox1"
@@ -87,27 +87,27 @@ Partial Class main
         Me.picName.Text = "     "
         Me.picName.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'LinkLabel2
+        'nextLink
         '
-        Me.LinkLabel2.AutoSize = True
-        Me.LinkLabel2.LinkColor = System.Drawing.Color.RoyalBlue
-        Me.LinkLabel2.Location = New System.Drawing.Point(188, 181)
-        Me.LinkLabel2.Name = "LinkLabel2"
-        Me.LinkLabel2.Size = New System.Drawing.Size(29, 13)
-        Me.LinkLabel2.TabIndex = 3
-        Me.LinkLabel2.TabStop = True
-        Me.LinkLabel2.Text = "Next"
+        Me.nextLink.AutoSize = True
+        Me.nextLink.LinkColor = System.Drawing.Color.RoyalBlue
+        Me.nextLink.Location = New System.Drawing.Point(188, 181)
+        Me.nextLink.Name = "nextLink"
+        Me.nextLink.Size = New System.Drawing.Size(29, 13)
+        Me.nextLink.TabIndex = 3
+        Me.nextLink.TabStop = True
+        Me.nextLink.Text = "Next"
         '
-        'LinkLabel1
+        'applyNowLink
         '
-        Me.LinkLabel1.AutoSize = True
-        Me.LinkLabel1.LinkColor = System.Drawing.Color.RoyalBlue
-        Me.LinkLabel1.Location = New System.Drawing.Point(131, 181)
-        Me.LinkLabel1.Name = "LinkLabel1"
-        Me.LinkLabel1.Size = New System.Drawing.Size(56, 13)
-        Me.LinkLabel1.TabIndex = 2
-        Me.LinkLabel1.TabStop = True
-        Me.LinkLabel1.Text = "Apply now"
+        Me.applyNowLink.AutoSize = True
+        Me.applyNowLink.LinkColor = System.Drawing.Color.RoyalBlue
+        Me.applyNowLink.Location = New System.Drawing.Point(131, 181)
+        Me.applyNowLink.Name = "applyNowLink"
+        Me.applyNowLink.Size = New System.Drawing.Size(56, 13)
+        Me.applyNowLink.TabIndex = 2
+        Me.applyNowLink.TabStop = True
+        Me.applyNowLink.Text = "Apply now"
         '
         'PictureBox
         '
@@ -456,8 +456,8 @@ Partial Class main
     Friend WithEvents hideButton As System.Windows.Forms.Button
     Friend WithEvents quitButton As System.Windows.Forms.Button
     Friend WithEvents picName As System.Windows.Forms.Label
-    Friend WithEvents LinkLabel2 As System.Windows.Forms.LinkLabel
-    Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
+    Friend WithEvents nextLink As System.Windows.Forms.LinkLabel
+    Friend WithEvents applyNowLink As System.Windows.Forms.LinkLabel
     Friend WithEvents btIphoneApp As System.Windows.Forms.Button
 
 End Class

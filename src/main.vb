@@ -321,7 +321,7 @@ Public Class main
         End Try
     End Function
 
-    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
+    Private Sub applyNowLink_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles applyNowLink.LinkClicked
         previewImage()
         Console.WriteLine(tempWalpaper)
         ' This always uses this form's picture box, since the link is only clickable while this
@@ -329,7 +329,7 @@ Public Class main
         customDesktop.changeWallpaper(PictureBox.Image, tempWalpaper)
     End Sub
 
-    Private Sub LinkLabel2_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
+    Private Sub nextLink_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles nextLink.LinkClicked
         previewImage()
     End Sub
 

@@ -68,7 +68,7 @@ Public Class MainTests
         form = Fresh(keepSaved:=True)
         Assert.Equal(left, Listed())
 
-        Handle("LinkLabel2_LinkClicked", Nothing, Nothing)
+        Handle("nextLink_LinkClicked", Nothing, Nothing)
         form.clearBut.PerformClick()
         Assert.Empty(Listed())
         Assert.Equal(" ", form.picName.Text)
@@ -81,14 +81,14 @@ Public Class MainTests
     <Fact>
     Sub NextShowsEachImageInBothBoxesAndStartsAgainAfterTheLast()
         Dim form As main = Fresh()
-        Handle("LinkLabel2_LinkClicked", Nothing, Nothing)
+        Handle("nextLink_LinkClicked", Nothing, Nothing)
         Assert.Null(form.PictureBox.ImageLocation)
         Assert.Equal("     ", form.picName.Text)
 
         form.pngCheck.Checked = True
         Handle("listImages", Images("holiday_beach_sunset.png", "b.png"))
         For Each i In {0, 1, 0}
-            Handle("LinkLabel2_LinkClicked", Nothing, Nothing)
+            Handle("nextLink_LinkClicked", Nothing, Nothing)
             Assert.Equal(Listed()(i), form.PictureBox.ImageLocation)
             Assert.Equal(Listed()(i), Small().PictureBox.ImageLocation)
             Assert.Equal(i, form.dirList.SelectedIndex)
@@ -101,12 +101,12 @@ Public Class MainTests
     Sub ApplyNowMakesEachImageInTurnTheWallpaper()
         Dim form As main = Fresh()
         IO.File.Delete(Wallpaper)
-        Handle("LinkLabel1_LinkClicked", Nothing, Nothing)
+        Handle("applyNowLink_LinkClicked", Nothing, Nothing)
         Assert.False(IO.File.Exists(Wallpaper))
         form.bmpCheck.Checked = True
         Handle("listImages", Images("a.bmp", "b.bmp"))
         For Each i In {0, 1}
-            Handle("LinkLabel1_LinkClicked", Nothing, Nothing)
+            Handle("applyNowLink_LinkClicked", Nothing, Nothing)
             Assert.Equal(i, form.dirList.SelectedIndex)
             Using written As Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(Wallpaper))), source As Image = Image.FromFile(Listed()(i))
                 Assert.Equal(Imaging.ImageFormat.Bmp, written.RawFormat)
