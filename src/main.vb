@@ -3,7 +3,7 @@ Imports System.Drawing.Imaging
 Public Class main
 
     Private customDesktop As Desktop = New Desktop()
-    Dim tempWalpaper As String = My.Computer.FileSystem.SpecialDirectories.Temp + "\Wallpaper.bmp"
+    Dim tempWallpaper As String = My.Computer.FileSystem.SpecialDirectories.Temp + "\Wallpaper.bmp"
     ''' <summary>
     ''' Counts Timer ticks. The designer sets the Timer to 1000 ms, so this is roughly elapsed
     ''' seconds.
@@ -64,23 +64,23 @@ Public Class main
                 ' the images shown are 1, 2, 3 and then none.
                 If loopCKB.Checked Then
                     previewImage()
-                    Console.WriteLine(tempWalpaper)
+                    Console.WriteLine(tempWallpaper)
                     ' While this form is hidden, the Controler picture box supplies the image
                     ' instead of this form's preview.
                     If Me.Visible Then
-                        customDesktop.changeWallpaper(PictureBox.Image, tempWalpaper)
+                        customDesktop.changeWallpaper(PictureBox.Image, tempWallpaper)
                     Else
                         Console.WriteLine("Using the small pic box")
-                        customDesktop.changeWallpaper(Controler.PictureBox.Image, tempWalpaper)
+                        customDesktop.changeWallpaper(Controler.PictureBox.Image, tempWallpaper)
                     End If
                 Else
                     If index <> dirList.Items.Count Then
                         previewImage()
                         If Me.Visible Then
-                            customDesktop.changeWallpaper(PictureBox.Image, tempWalpaper)
+                            customDesktop.changeWallpaper(PictureBox.Image, tempWallpaper)
                         Else
                             Console.WriteLine("Using the small pic box")
-                            customDesktop.changeWallpaper(Controler.PictureBox.Image, tempWalpaper)
+                            customDesktop.changeWallpaper(Controler.PictureBox.Image, tempWallpaper)
                         End If
                     End If
                 End If
@@ -323,10 +323,10 @@ Public Class main
 
     Private Sub applyNowLink_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles applyNowLink.LinkClicked
         previewImage()
-        Console.WriteLine(tempWalpaper)
+        Console.WriteLine(tempWallpaper)
         ' This always uses this form's picture box, since the link is only clickable while this
         ' form is shown.
-        customDesktop.changeWallpaper(PictureBox.Image, tempWalpaper)
+        customDesktop.changeWallpaper(PictureBox.Image, tempWallpaper)
     End Sub
 
     Private Sub nextLink_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles nextLink.LinkClicked
