@@ -9,10 +9,10 @@ Public Class main
     ''' seconds.
     ''' </summary>
     Dim seconds As Integer = 0
+    Dim imageList As String()
     ''' <summary>
     ''' Position in dirList of the next image to preview. It advances only after a preview succeeds.
     ''' </summary>
-    Dim imageList As String()
     Dim index As Integer = 0
 
     Protected Overrides ReadOnly Property CreateParams() As CreateParams
